@@ -7,13 +7,13 @@ Public Class GdiTextEx
   Inherits GdiText
   Private _Rotate As Single = 0
   Private _RotatePos As Point = Nothing
-  Public Overrides Sub Initialize(env As RenderingEnv, reportDesign As ReportDesign, region As Region, design As ElementDesign, text As String)
+  Public Overrides Sub Initialize(env As RenderingEnv, reportDesign As ReportDesign, region As component.Region, design As ElementDesign, text As String)
     MyBase.Initialize(env, reportDesign, region, design, text)
 
     ' Rebase the region to the origin, keeping its size, so the original top-left corner becomes
     ' the pivot Draw rotates about.
     If Not design.IsNull("rotate") Then
-      Dim newRegion As New Region()
+      Dim newRegion As New component.Region()
       newRegion.Right = Me.Region.GetWidth()
       newRegion.Bottom = Me.Region.GetHeight()
       _RotatePos = New Point(CInt(Me.Region.Left), CInt(Me.Region.Top))
