@@ -26,8 +26,8 @@ Public Class GdiTextEx
     ' Restoring this transform afterward keeps the rotation from carrying over to later
     ' elements.
     Dim old As Drawing2D.Matrix = Me.Graphics.Transform
+    Me.Graphics.TranslateTransform(_RotatePos.X, _RotatePos.Y)
     If _Rotate <> 0 Then
-      Me.Graphics.TranslateTransform(_RotatePos.X, _RotatePos.Y)
       Me.Graphics.RotateTransform(_Rotate)
     End If
     MyBase.Draw()

@@ -8,6 +8,7 @@ Public Class RendererTest
   ' Ink lies below the corner: right of it unturned, left of it turned a quarter.
   <Theory>
   <InlineData(Nothing)>
+  <InlineData(0)>
   <InlineData(90)>
   Public Sub DrawsTurnedAboutTheCorner(rotate As Object)
     For Each gdiRenderer In {New GdiFieldRenderer, New GdiTextRenderer}
