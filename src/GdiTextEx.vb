@@ -32,6 +32,7 @@ Public Class GdiTextEx
     End If
     MyBase.Draw()
     Me.Graphics.Transform = old
+    old.Dispose()
   End Sub
 
 End Class
