@@ -10,8 +10,8 @@ Module Program
       Dim env As New RenderingEnv With {.Graphics = graphics}
       Dim design As New component.ElementDesign
       If args.Length > 1 Then design("rotate") = args(1)
-      Call New GdiFieldRenderer().Render(env, New component.Region With {.Left = 100, .Top = 50, .Right = 300}, design, args(0))
-      Call New GdiTextRenderer().Render(env, New component.Region With {.Left = 100, .Top = 150, .Right = 300}, design, args(0))
+      Call New GdiFieldRenderer().Render(env, New component.Region With {.Left = 100, .Top = 50}, design, args(0))
+      Call New GdiTextRenderer().Render(env, New component.Region With {.Left = 100, .Top = 150}, design, args(0))
       bitmap.Save("example.png")
     End Using
   End Sub
